@@ -1194,6 +1194,24 @@ Public Class Form1
         TextBox12.Text = ""
     End Sub
 
+    ''' <summary>
+    ''' Shows in a message box what a negative code returned by the lookup library means, and the
+    ''' number itself for a code it does not know.
+    ''' </summary>
+    Private Sub DispErrorMsg(ByVal errcode As Integer)
+        If errcode = -1 Then
+            MsgBox("データベースが読めません、エラーコード = " & errcode)
+        ElseIf errcode = -2 Then
+            MsgBox("機能番号が不正です、エラーコード = " & errcode)
+        ElseIf errcode = -3 Then
+            MsgBox("指定値が範囲外です、エラーコード = " & errcode)
+        ElseIf errcode = -4 Then
+            MsgBox("該当する結果がありません、エラーコード = " & errcode)
+        Else
+            MsgBox("エラーコード = " & errcode)
+        End If
+    End Sub
+
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Me.Close()

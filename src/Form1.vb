@@ -28,6 +28,9 @@ Public Class Form1
 
         If i = 0 Then
             TextBox4.Text = "「" & TextBox1.Text & "」が見つかりません"
+        ElseIf i < 0 Then
+            TextBox4.Text = "エラーです = " & i
+            DispErrorMsg(i)
         Else
             ' Item 1 goes to TextBox4. Item 6, the name, goes to TextBox6.
             VBOntGetResult(11, 1, 0, 0, strresult)
@@ -91,10 +94,11 @@ Public Class Form1
             keyindex = VBOntExecFunc(pagecount, 10)
         End If
 
-        ' There is no branch for a negative count here. For 0 To keyindex - 1 then runs zero
-        ' times, and the boxes stay cleared.
         If keyindex = 0 Then
             TextBox4.Text = "「" & TextBoxSYMNAME.Text & "」が見つかりません"
+        ElseIf keyindex < 0 Then
+            TextBox4.Text = "エラーです = " & keyindex
+            DispErrorMsg(keyindex)
         Else
             For i = 0 To keyindex - 1
                 ' Item 22 hands the grade back as the return value, not in strresult. It is read
@@ -1219,9 +1223,10 @@ Public Class Form1
 
 
     ''' <summary>
-    ''' Shared KeyUp handler for three combo boxes, but it only reads and changes ComboBox1. The
-    ''' Static variables are shared by all three boxes and kept between calls, so a key pressed in
-    ''' ComboBoxCmpWay or ComboBoxSYMCLAS can move ComboBox1's state.
+    ''' Shared KeyUp handler for three combo boxes, but it only reads and changes ComboBox1. Enter
+    ''' searches or selects only in ComboBox1 itself. The Static variables are shared by all three
+    ''' boxes and kept between calls, so Escape in ComboBoxCmpWay or ComboBoxSYMCLAS can move
+    ''' ComboBox1's state.
     ''' </summary>
     Private Sub ComboBox1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ComboBox1.KeyUp, ComboBoxCmpWay.KeyUp, ComboBoxSYMCLAS.KeyUp
         ' False means the next Enter with the list closed runs a new search. True means it takes
@@ -1238,7 +1243,7 @@ Public Class Form1
         strresult = Space(128)
 
         ' Both the search path and the selection path run only when the list is closed at KeyUp.
-        If ComboBox1.DroppedDown = False And e.KeyCode = Keys.Enter Then
+        If sender Is ComboBox1 And ComboBox1.DroppedDown = False And e.KeyCode = Keys.Enter Then
             If listupended = False Then
                 '新規での入力。現状のテキストを読込、変換して一覧を作る。
                 oldstr = ComboBox1.Text
@@ -1262,6 +1267,9 @@ Public Class Form1
                 Next
 
                 If keyindex = 0 Then
+                ElseIf keyindex < 0 Then
+                    DispErrorMsg(keyindex)
+                    Exit Sub
                 Else
                     For i = 0 To keyindex - 1
                         VBOntGetResult(20, 21, i, 0, strresult)

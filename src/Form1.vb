@@ -42,7 +42,7 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' F2 searches symptom codes by name. pagecount holds the function number, not a page size.
+    ''' F2 searches symptom codes by name.
     ''' </summary>
     Private Sub ButtonF2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonF2.Click
         Dim keyindex As Integer
@@ -50,7 +50,7 @@ Public Class Form1
         Dim gcount As Integer
         Dim strresult As String
 
-        Dim pagecount As Integer
+        Dim iques As Integer
 
         If TextBoxSYMNAME.Text = "" Then
             TextBox2.Text = "F2 症状所見用語(例:顔色が青い)から症状所見管理コード(グレード別複数)を検索"
@@ -65,16 +65,16 @@ Public Class Form1
         ' the handler stops after the screen has already been cleared.
         If ComboBoxCmpWay.SelectedIndex = 0 Then
             TextBox2.Text = "F2 GetSymcdBySymname のテストを実行します"
-            pagecount = 20
+            iques = 20
         ElseIf ComboBoxCmpWay.SelectedIndex = 1 Then
             TextBox2.Text = "F2 GetSymcdBySymnameGrd のテストを実行します"
-            pagecount = 21
+            iques = 21
         ElseIf ComboBoxCmpWay.SelectedIndex = 2 Then
             TextBox2.Text = "F2 GetSymcdBySymnamePart のテストを実行します"
-            pagecount = 22
+            iques = 22
         ElseIf ComboBoxCmpWay.SelectedIndex = 3 Then
             TextBox2.Text = "F2 GetSymcdBySymnameLevenshtein のテストを実行します"
-            pagecount = 23
+            iques = 23
         Else
             MsgBox("検索方法を指定してください")
             Exit Sub
@@ -91,7 +91,7 @@ Public Class Form1
         Else
             ' Every name search and the ComboBox1 list pass the grade under key 901.
             VBOntSet_integer(901, Int32.Parse(TextBoxCmpGrd.Text))
-            keyindex = VBOntExecFunc(pagecount, 10)
+            keyindex = VBOntExecFunc(iques, 10)
         End If
 
         If keyindex = 0 Then
@@ -103,15 +103,15 @@ Public Class Form1
             For i = 0 To keyindex - 1
                 ' Item 22 hands the grade back as the return value, not in strresult. It is read
                 ' first so grade, code and name on screen belong to the same index i.
-                gcount = VBOntGetResult(pagecount, 22, i, 0, strresult)
+                gcount = VBOntGetResult(iques, 22, i, 0, strresult)
                 ' The count shown includes the result about to be displayed, so three results
                 ' prompt 3, 2, 1. Loops that pause after displaying use keyindex - i - 1 and
                 ' prompt 2, 1, 0.
                 MsgBox("結果を表示します, 残り" & keyindex - i & "です。")
                 TextBox4.Text = "GRD = " & gcount
-                VBOntGetResult(pagecount, 20, i, 0, strresult)
+                VBOntGetResult(iques, 20, i, 0, strresult)
                 TextBox6.Text = "SYMCD=" & strresult
-                VBOntGetResult(pagecount, 21, i, 0, strresult)
+                VBOntGetResult(iques, 21, i, 0, strresult)
                 TextBox8.Text = "OBJNAME=" & strresult
             Next
         End If
@@ -794,7 +794,7 @@ Public Class Form1
         Dim gcount As Integer
         Dim i As Integer
         Dim strresult As String
-        Dim pagecount As Integer
+        Dim iques As Integer
 
         If TextBoxANANAME.Text = "" Then
             TextBox2.Text = "F13 人体部位用語(例:頭)から人体部位管理コード(グレード別複数)を検索"
@@ -805,16 +805,16 @@ Public Class Form1
         ClearText()
         If ComboBoxCmpWay.SelectedIndex = 0 Then
             TextBox2.Text = "F13 GetAnacdByAnaname のテストを実行します"
-            pagecount = 130
+            iques = 130
         ElseIf ComboBoxCmpWay.SelectedIndex = 1 Then
             TextBox2.Text = "F13 GetAnacdByAnanameGrd のテストを実行します"
-            pagecount = 131
+            iques = 131
         ElseIf ComboBoxCmpWay.SelectedIndex = 2 Then
             TextBox2.Text = "F13 GetAnacdByAnanamePart のテストを実行します"
-            pagecount = 132
+            iques = 132
         ElseIf ComboBoxCmpWay.SelectedIndex = 3 Then
             TextBox2.Text = "F13 GetAnacdByAnanameLevenshtein のテストを実行します"
-            pagecount = 133
+            iques = 133
         Else
             MsgBox("検索方法を指定してください")
             Exit Sub
@@ -826,7 +826,7 @@ Public Class Form1
             Exit Sub
         Else
             VBOntSet_integer(901, Int32.Parse(TextBoxCmpGrd.Text))
-            keyindex = VBOntExecFunc(pagecount, 10)
+            keyindex = VBOntExecFunc(iques, 10)
         End If
 
         If keyindex = 0 Then
@@ -836,12 +836,12 @@ Public Class Form1
             DispErrorMsg(keyindex)
         Else
             For i = 0 To keyindex - 1
-                gcount = VBOntGetResult(pagecount, 62, i, 0, strresult)
+                gcount = VBOntGetResult(iques, 62, i, 0, strresult)
                 MsgBox("結果を表示します, 残り" & keyindex - i & "です。")
                 TextBox4.Text = "GRD = " & gcount
-                VBOntGetResult(pagecount, 60, i, 0, strresult)
+                VBOntGetResult(iques, 60, i, 0, strresult)
                 TextBox6.Text = "ANACD=" & strresult
-                VBOntGetResult(pagecount, 61, i, 0, strresult)
+                VBOntGetResult(iques, 61, i, 0, strresult)
                 TextBox8.Text = "OBJNAME=" & strresult
             Next
         End If

@@ -683,8 +683,7 @@ Public Class Form1
         VBOntSet_integer(900, Int32.Parse(TextBoxBunruiNo.Text))
         VBOntSet_str_in(TextBox1.Text, 0)
         iques = 111
-        ' The call passes 111 directly while the reads below use iques. The two must stay equal.
-        keyindex = VBOntExecFunc(111, 10)
+        keyindex = VBOntExecFunc(iques, 10)
 
         If keyindex = 0 Then
             TextBox4.Text = "「" & TextBox1.Text & "」の子供が見つかりません"
